@@ -14,7 +14,11 @@ Public Class client
     Private ussd
 
     Private Sub ButtonDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDisconnect.Click
+        On Error GoTo L0
         drv.Disconnect()
+        Exit Sub
+L0:
+        MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub ButtonConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConnect.Click

@@ -37,8 +37,11 @@ Public Class ClientTests
                 Next
             End Sub
         timer.Start()
-        action()
-        timer.Dispose()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
         Return shown
     End Function
 
@@ -75,6 +78,7 @@ Public Class ClientTests
 
     <Fact>
     Public Sub ModemStatusShowsConnection()
+        Assert.StartsWith("[Error] ", Assert.Single(Click("ButtonDisconnect")))
         Click("ButtonInitialize")
         Box("TextBoxPort").Text = "COM7"
         Assert.Empty(Click("ButtonConnect"))
