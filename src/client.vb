@@ -14,19 +14,19 @@ Public Class client
     Private ussd
 
     Private Sub ButtonDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDisconnect.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         drv.Disconnect()
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub ButtonConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonConnect.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         drv.PortName = TextBoxPort.Text
         drv.Connect()
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
@@ -34,7 +34,7 @@ L0:
     ''' All other buttons need the objects made here.
     ''' </summary>
     Private Sub ButtonInitialize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInitialize.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         drv = New SMSDriver()
         TextBoxPort.Text = drv.PortName
         msg = CreateObject("HeadwindGSM.SMSMessage")
@@ -45,21 +45,21 @@ L0:
         hdlr.Register()
         hmem = New SMSMemory()
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub ButtonStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStatus.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim s As String = drv.StatusStr
         MessageBox.Show(s, "Modem status")
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub ButtonSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSend.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         msg.To = TextBoxTo.Text
         msg.Body = TextBoxBody.Text
         msg.URL = TextBoxURL.Text
@@ -69,53 +69,53 @@ L0:
         ' is still checked for status.
         msg = CreateObject("HeadwindGSM.SMSMessage")
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub ButtonSMSStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSMSStatus.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim s As String = sentMsg.StatusStr
         MessageBox.Show(s, "SMS status")
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub hdlr_IncomingSMS(ByVal sms As Object) Handles hdlr.IncomingSMS
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         MessageBox.Show("SMS from " + sms.From, sms.Body)
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub client_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Errors are ignored here, such as when Initialize never ran and hdlr is Nothing.
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         hdlr.Unregister()
-L0:
+ErrorHandler:
     End Sub
 
     Private Sub ButtonRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRefresh.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         ' The list is refilled in hmem_Completed, not here.
         ListMemory.Items.Clear()
         hmem.Read()
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
     Private Sub hmem_Completed() Handles hmem.Completed
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         MessageBox.Show("Reading completed", "Completed")
         Dim sms As SMSMessage
         For Each sms In hmem
             ListMemory.Items.Add(sms.Body)
         Next
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
@@ -124,12 +124,12 @@ L0:
     End Sub
 
     Private Sub ButtonClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClear.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         hmem.Clear()
         ' Skipped if Clear fails, so the list still shows the memory.
         ListMemory.Items.Clear()
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 
@@ -142,12 +142,12 @@ L0:
     End Sub
 
     Private Sub ButtonUSSD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUSSD.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         ussd = CreateObject("HeadwindGSM.USSDRequest")
         ussd.Content = USSDCommand.Text
         ussd.SendWithReply(drv)
         Exit Sub
-L0:
+ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
     End Sub
 End Class
