@@ -51,8 +51,7 @@ ErrorHandler:
 
     Private Sub ButtonStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStatus.Click
         On Error GoTo ErrorHandler
-        Dim s As String = drv.StatusStr
-        MessageBox.Show(s, "Modem status")
+        MessageBox.Show(drv.StatusStr, "Modem status")
         Exit Sub
 ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
@@ -75,8 +74,7 @@ ErrorHandler:
 
     Private Sub ButtonSMSStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSMSStatus.Click
         On Error GoTo ErrorHandler
-        Dim s As String = sentMsg.StatusStr
-        MessageBox.Show(s, "SMS status")
+        MessageBox.Show(sentMsg.StatusStr, "SMS status")
         Exit Sub
 ErrorHandler:
         MessageBox.Show(Err.Description, "Error")
